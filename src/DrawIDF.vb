@@ -78,7 +78,7 @@ Public Class DrawIDF
 
         For i = 0 To DataGridView_IT.Rows.Count - 1
             For j = 1 To DataGridView_IT.Columns.Count - 2
-                DataGridView_IT.Rows(i).Cells(j).Value = Round((F_h_24(Avg(j - 1), CDbl(DataGridView_IT.Rows(i).Cells(0).Value), StdDiv(j - 1))) / (DataGridView_IT.Rows(i).Cells(0).Value), 3)
+                DataGridView_IT.Rows(i).Cells(j).Value = Round(F_h_24(Avg(j - 1), CDbl(DataGridView_IT.Rows(i).Cells(DataGridView_IT.Columns.Count - 1).Value), StdDiv(j - 1)), 3)
             Next
         Next
         ' Cleared first so repeated draws start fresh and series index i lines up with grid row i.

@@ -243,6 +243,7 @@ Public Class Main
 #Region "IDF_Curves"
 
     Private Sub B_addCol_IDF_Cruves_Click(ByVal sender As Object, ByVal e As EventArgs) Handles B_addCol_IDF_Cruves.Click
+        DataGridView_IDF_CURVES_INPUT.CancelEdit()
         ' Both grids get a column together so depth column j+1 and its duration in cell j+1 of the
         ' duration row stay aligned.
         DataGridView_IDF_CURVES_INPUT.Columns.Add("", "")
@@ -405,11 +406,12 @@ Public Class Main
             'first clearing all rows inside the dataGridView_IDF_CURVES_TMAX table
             DGV_IDF_Curves_Avg_STD.Rows.Clear()
             ' Columns are rebuilt from the current duration count on every run, so the old ones
-            ' are removed first.
+            ' are removed first; DrawIDF's "T " column goes back in as its column 0.
             DataGridView_IDF_CURVES_OUTPUT.Rows.Clear()
             DataGridView_IDF_CURVES_OUTPUT.Columns.Clear()
             DrawIDF.DataGridView_IT.Rows.Clear()
             DrawIDF.DataGridView_IT.Columns.Clear()
+            DrawIDF.DataGridView_IT.Columns.Add(DrawIDF.Column1)
 
             Dim i As Integer
             For i = 0 To DataGridView_IDF_CURVES_INPUT_I.Rows(0).Cells.Count - 2
@@ -462,7 +464,7 @@ Public Class Main
                 For j = 0 To DataGridView_IDF_CURVES_INPUT.Rows.Count - 2
                     STD_DIV(i) = STD_DIV(i) + (TEMP_ARR(i, j) - Avg(i)) ^ 2
                 Next
-                STD_DIV(i) = STD_DIV(i) / (DataGridView_IDF_CURVES_INPUT.Rows.Count - 3)
+                STD_DIV(i) = STD_DIV(i) / (DataGridView_IDF_CURVES_INPUT.Rows.Count - 2)
                 STD_DIV(i) = Math.Sqrt(STD_DIV(i))
                 StatusLabel.Text = "Calculating StdDiv..." & Str((100 * CInt((i / Avg.Length)))) & "%"
 

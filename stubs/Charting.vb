@@ -45,8 +45,28 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property MarkerSize As Integer
     End Class
 
+    ' Raised by each change to what a chart draws, so that the charts repaint.
+    Friend Module ChartChanges
+        Friend Event Changed()
+        Friend Sub Raise()
+            RaiseEvent Changed()
+        End Sub
+    End Module
+
+    Public Class ChangingCollection(Of T)
+        Inherits Collection(Of T)
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As T)
+            MyBase.InsertItem(index, item)
+            ChartChanges.Raise()
+        End Sub
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            ChartChanges.Raise()
+        End Sub
+    End Class
+
     Public Class DataPointCollection
-        Inherits Collection(Of DataPoint)
+        Inherits ChangingCollection(Of DataPoint)
         Public Sub AddXY(ByVal xValue As Double, ByVal yValue As Double)
             Add(New DataPoint(xValue, yValue))
         End Sub
@@ -57,7 +77,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property ChartArea As String
         Public Property Legend As String
         Public Property ChartType As SeriesChartType
+        Private _Color As Color
         Public Property Color As Color
+            Get
+                Return _Color
+            End Get
+            Set(ByVal value As Color)
+                _Color = value
+                ChartChanges.Raise()
+            End Set
+        End Property
         Public Property BackSecondaryColor As Color
         Public Property MarkerStyle As MarkerStyle
         Public Property MarkerSize As Integer = 5
@@ -68,7 +97,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class SeriesCollection
-        Inherits Collection(Of Series)
+        Inherits ChangingCollection(Of Series)
         Public Overloads Function Add(ByVal name As String) As Series
             Dim series As New Series With {.Name = name}
             Add(series)
@@ -111,7 +140,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class Legend
         Public Property Name As String
-        Public Property Enabled As Boolean = True
+        Private _Enabled As Boolean = True
+        Public Property Enabled As Boolean
+            Get
+                Return _Enabled
+            End Get
+            Set(ByVal value As Boolean)
+                _Enabled = value
+                ChartChanges.Raise()
+            End Set
+        End Property
     End Class
 
     Public Class Title
@@ -130,12 +168,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public ReadOnly Property Legends As New Collection(Of Legend)
         Public ReadOnly Property Titles As New Collection(Of Title)
         Public Property BorderlineWidth As Integer
-        ' What the last drawing showed; a change made after it repaints the chart.
-        Private Shown As String
 
         Public Sub New()
             DoubleBuffered = True
-            AddHandler Application.Idle, AddressOf RepaintWhenChanged
+            AddHandler ChartChanges.Changed, AddressOf Invalidate
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -157,16 +193,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-            RemoveHandler Application.Idle, AddressOf RepaintWhenChanged
+            RemoveHandler ChartChanges.Changed, AddressOf Invalidate
             MyBase.Dispose(disposing)
-        End Sub
-
-        Private Function State() As String
-            Return String.Join(";", Series.Select(Function(s) s.Name & s.Color.ToArgb() & s.Points.Count)) & Legends.Any(Function(l) l.Enabled)
-        End Function
-
-        Private Sub RepaintWhenChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If State() <> Shown Then Invalidate()
         End Sub
 
         Private Function TitleText(ByVal docking As Docking) As String
@@ -180,13 +208,14 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         Private Sub Draw(ByVal g As Graphics)
-            Shown = State()
             Dim pane As New GraphPane(New RectangleF(0, 0, Width, Height), "", TitleText(Docking.Bottom), TitleText(Docking.Left))
             pane.Title.IsVisible = False
             pane.Legend.IsVisible = Legends.Any(Function(l) l.Enabled)
             Dim colors As New ColorSymbolRotator()
             For Each s In Series
-                Dim color = If(s.Color.IsEmpty, colors.NextColor, s.Color)
+                ' Each series takes the colour of its place, unless the code set one.
+                Dim color = colors.NextColor
+                If Not s.Color.IsEmpty Then color = s.Color
                 Dim points As New PointPairList(s.Points.Select(Function(p) p.XValue).ToArray(), s.Points.Select(Function(p) p.YValues(0)).ToArray())
                 Dim curve = pane.AddCurve(s.Name, points, color, SymbolType.Square)
                 ' Spline is the only chart type the forms use.
