@@ -223,10 +223,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 curve.Symbol.Size = s.MarkerSize
                 curve.Symbol.Fill = New Fill(If(s.MarkerColor.IsEmpty, color, s.MarkerColor))
             Next
-            If ChartAreas.Count > 0 Then
-                SetScale(pane.XAxis.Scale, ChartAreas(0).AxisX)
-                SetScale(pane.YAxis.Scale, ChartAreas(0).AxisY)
-            End If
+            SetScale(pane.XAxis.Scale, ChartAreas(0).AxisX)
+            SetScale(pane.YAxis.Scale, ChartAreas(0).AxisY)
             pane.AxisChange(g)
             pane.Draw(g)
         End Sub
