@@ -55,15 +55,17 @@ Public Class DrawIDF
 
     End Sub   
     Private Sub ColorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorsToolStripMenuItem.Click
-        Chart1.Series(0).Color = Color.Black
-        Chart1.Series(0).BackSecondaryColor = Color.White
+        For i = 0 To Chart1.Series.Count - 1
+            Chart1.Series(i).Color = If(ColorsToolStripMenuItem.Checked, Color.Empty, Color.Black)
+            Chart1.Series(i).BackSecondaryColor = Color.White
+        Next
     End Sub
 
     Private Sub DrawIDF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         For i = 0 To Chart1.Series.Count - 1
-            Chart1.Series(0).Points(0).BorderDashStyle = DataVisualization.Charting.ChartDashStyle.Solid
-            Chart1.Series(0).Points(0).MarkerStyle = DataVisualization.Charting.MarkerStyle.Square
-            Chart1.Series(0).Points(0).MarkerSize = 8
+            Chart1.Series(i).BorderDashStyle = DataVisualization.Charting.ChartDashStyle.Solid
+            Chart1.Series(i).MarkerStyle = DataVisualization.Charting.MarkerStyle.Square
+            Chart1.Series(i).MarkerSize = 8
             Chart1.Series(i).ChartType = DataVisualization.Charting.SeriesChartType.Spline
         Next
     End Sub

@@ -54,9 +54,9 @@ Public Class Main
             'This function is used to calculate Q peak [m^3/sec]
         End Function
         Function F_psi_t__CSC(ByVal h As Double, ByVal CN As Double) As Double
-            ' When h equals 200/CN - 2 the denominator is zero and the Double result is NaN, not
-            ' an exception.
-            Return ((h - (200 / CN - 2)) * 25.4) ^ 2 / (h * ((h - (200 / CN - 2)) * 25.4))
+            ' psi_t is the runoff depth of F_h_eff over the storm depth h, both in mm: h = 254 and
+            ' CN = 80 give about 191.0 / 254, 0.752.
+            Return ((h / 25.4 - (200 / CN - 2)) * 25.4) ^ 2 / (h * ((h / 25.4 + (800 / CN - 8)) * 25.4))
             'This function calculates psi_t using Soil conservation curve equations
         End Function
         Function F_h_eff(ByVal h_24 As Double, ByVal CN As Double) As Double
@@ -405,6 +405,7 @@ Public Class Main
             'This funciton is executed to calculate the data and fill in the table below
             'first clearing all rows inside the dataGridView_IDF_CURVES_TMAX table
             DGV_IDF_Curves_Avg_STD.Rows.Clear()
+            DGV_IDF_Curves_Avg_STD.Columns.Clear()
             ' Columns are rebuilt from the current duration count on every run, so the old ones
             ' are removed first; DrawIDF's "T " column goes back in as its column 0.
             DataGridView_IDF_CURVES_OUTPUT.Rows.Clear()
@@ -455,7 +456,7 @@ Public Class Main
                 Next
                 ' Rows.Count - 1 is the number of data rows, the placeholder excluded.
                 Avg(i) = Avg(i) / (DataGridView_IDF_CURVES_INPUT.Rows.Count - 1)
-                StatusLabel.Text = "Calculating Average..." & Str((100 * CInt((i / Avg.Length)))) & "%"
+                StatusLabel.Text = "Calculating Average..." & Str(CInt(100 * i / Avg.Length)) & "%"
             Next
             StatusLabel.Text = "Calculating Average...100%"
 
@@ -466,7 +467,7 @@ Public Class Main
                 Next
                 STD_DIV(i) = STD_DIV(i) / (DataGridView_IDF_CURVES_INPUT.Rows.Count - 2)
                 STD_DIV(i) = Math.Sqrt(STD_DIV(i))
-                StatusLabel.Text = "Calculating StdDiv..." & Str((100 * CInt((i / Avg.Length)))) & "%"
+                StatusLabel.Text = "Calculating StdDiv..." & Str(CInt(100 * i / Avg.Length)) & "%"
 
             Next
 

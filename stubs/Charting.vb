@@ -41,8 +41,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public ReadOnly Property YValues As Double()
         Public Property BorderDashStyle As ChartDashStyle
         Public Property MarkerColor As Color
-        Public Property MarkerStyle As MarkerStyle
-        Public Property MarkerSize As Integer
     End Class
 
     ' Raised by each change to what a chart draws, so that the charts repaint.
@@ -88,6 +86,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Set
         End Property
         Public Property BackSecondaryColor As Color
+        Public Property BorderDashStyle As ChartDashStyle
         Public Property MarkerStyle As MarkerStyle
         Public Property MarkerSize As Integer = 5
         Public Property MarkerColor As Color
