@@ -31,7 +31,7 @@ Partial Class DrawIDF
         Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton2 = New System.Windows.Forms.ToolStripDropDownButton()
-        Me.TitleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LegendsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ColorsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.DataGridView_IT = New System.Windows.Forms.DataGridView()
@@ -73,19 +73,19 @@ Partial Class DrawIDF
         '
         'ToolStripButton2
         '
-        Me.ToolStripButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TitleToolStripMenuItem, Me.ColorsToolStripMenuItem})
+        Me.ToolStripButton2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LegendsToolStripMenuItem, Me.ColorsToolStripMenuItem})
         Me.ToolStripButton2.Name = "ToolStripButton2"
         Me.ToolStripButton2.Size = New System.Drawing.Size(62, 22)
         Me.ToolStripButton2.Text = "Options"
         '
-        'TitleToolStripMenuItem
+        'LegendsToolStripMenuItem
         '
-        Me.TitleToolStripMenuItem.Checked = True
-        Me.TitleToolStripMenuItem.CheckOnClick = True
-        Me.TitleToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.TitleToolStripMenuItem.Name = "TitleToolStripMenuItem"
-        Me.TitleToolStripMenuItem.Size = New System.Drawing.Size(118, 22)
-        Me.TitleToolStripMenuItem.Text = "Legends"
+        Me.LegendsToolStripMenuItem.Checked = True
+        Me.LegendsToolStripMenuItem.CheckOnClick = True
+        Me.LegendsToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.LegendsToolStripMenuItem.Name = "LegendsToolStripMenuItem"
+        Me.LegendsToolStripMenuItem.Size = New System.Drawing.Size(118, 22)
+        Me.LegendsToolStripMenuItem.Text = "Legends"
         '
         'ColorsToolStripMenuItem
         '
@@ -169,7 +169,7 @@ Partial Class DrawIDF
     Friend WithEvents Chart1 As System.Windows.Forms.DataVisualization.Charting.Chart
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents TitleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LegendsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ColorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DataGridView_IT As System.Windows.Forms.DataGridView
     Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton

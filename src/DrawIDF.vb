@@ -44,9 +44,9 @@ Public Class DrawIDF
         SaveFile()
     End Sub
 
-    Private Sub TiitleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TitleToolStripMenuItem.Click
+    Private Sub LegendsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LegendsToolStripMenuItem.Click
         For i = 0 To Chart1.Legends.Count - 1
-            Chart1.Legends(i).Enabled = TitleToolStripMenuItem.Checked
+            Chart1.Legends(i).Enabled = LegendsToolStripMenuItem.Checked
         Next
     End Sub
 
