@@ -95,7 +95,6 @@ Public Class DrawIDF
             Chart1.Series(i).ChartType = DataVisualization.Charting.SeriesChartType.Spline
             Chart1.Series(i).MarkerStyle = MarkerStyle.Square
             Chart1.Series(i).MarkerSize = 4
-            Chart1.Series(i).ChartType = DataVisualization.Charting.SeriesChartType.Spline
             For j = 1 To DataGridView_IT.Columns.Count - 2
                 ' The column header text is the X value and must convert to a number.
                 Chart1.Series(i).Points.AddXY(CDbl(DataGridView_IT.Columns(j).HeaderCell.Value), CDbl(DataGridView_IT.Rows(i).Cells(j).Value))

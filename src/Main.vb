@@ -114,7 +114,7 @@ Public Class Main
             Area_Storage_Clear_Chart(Chart_FA, True, "removing area chart...", StatusLabel)
             Area_Storage_Clear_Chart(Chart_FS, True, "removing Storage chart...", StatusLabel)
         Catch ex As Exception
-            StatusLabel.Text = "!!!" + ex.Message.ToString
+            StatusLabel.Text = "!!!" + ex.Message
         End Try
         StatusLabel.Text = "Done"
     End Sub
@@ -527,9 +527,6 @@ Public Class Main
     Private Sub B_IDF_Curves_Draw_Curves_Click(ByVal sender As Object, ByVal e As EventArgs) Handles B_IDF_Curves_Draw_Curves.Click
 
         DrawIDF.Chart1.Series.Clear()
-        Dim I As Integer
-        For I = 0 To DataGridView_IDF_CURVES_INPUT_I.Rows(0).Cells.Count - 2
-        Next
 
         DrawIDF.Show()
     End Sub
@@ -545,7 +542,7 @@ Public Class Main
     ''' </summary>
     Public Function getval(ByVal str As String)
 
-        Dim Vals As String() = str.Split(vbTab).ToArray()
+        Dim Vals As String() = str.Split(vbTab)
         Dim RetVals(7) As String
         Dim counter As Integer = 0
         Dim Val1 As String
